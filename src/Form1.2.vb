@@ -8,10 +8,10 @@ Partial Public Class Form1
   ''' and 7, and Set_butt2 fills only 3, 4 and 6.
   ''' </summary>
   Dim Commbo2(11) As ComboBox
-  Dim Lb_TBL2(11) As Label
+  Friend Lb_TBL2(11) As Label
   Dim Set_butt(18) As Button
-  Dim confirm(6) As Label
-  Dim confirm2(6) As Label
+  Friend confirm(6) As Label
+  Friend confirm2(6) As Label
   Dim Set_butt2(6) As Button
   Dim Commbo1(5) As ComboBox
 
@@ -23,10 +23,10 @@ Partial Public Class Form1
     Dim ListIndex As Integer
     Main_Path = System.IO.Path.GetDirectoryName( _
      System.Reflection.Assembly.GetExecutingAssembly.Location)
-    ' Appending a trailing backslash lets the bitmap file names below be concatenated directly
-    ' onto Main_Path.
-    If Strings.Right(Main_Path, 1) <> "\" Then
-      Main_Path = Main_Path & "\"
+    ' Appending a trailing directory separator lets the bitmap file names below be concatenated
+    ' directly onto Main_Path.
+    If Strings.Right(Main_Path, 1) <> IO.Path.DirectorySeparatorChar Then
+      Main_Path = Main_Path & IO.Path.DirectorySeparatorChar
     End If
 
     ' All eleven entries must be assigned before the next loop, because setting SelectedIndex
@@ -142,6 +142,9 @@ Partial Public Class Form1
   Private Sub ｱﾌﾟﾘｹｰｼｮﾝの終了ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ｱﾌﾟﾘｹｰｼｮﾝの終了ToolStripMenuItem.Click
     Call Exit_Appri()
   End Sub
+  Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Call Exit_Appri()
+  End Sub
 
   Private Sub ｴｱｰﾓﾆﾀToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ｴｱｰﾓﾆﾀToolStripMenuItem.Click
     If Not Open_port_Check() Then
@@ -164,10 +167,10 @@ Partial Public Class Form1
   End Function
 
   ''' <summary>
-  ''' Only ID 2 fills the table, and any other ID leaves indices 0 to 9 cleared.
+  ''' Only ID 2 fills the table, and any other ID leaves the whole table cleared.
   ''' </summary>
   Public Sub Root_Tbl_move(ByVal ID As Integer)
-    Array.Clear(Pub_Root_Tbl, 0, 10)
+    Array.Clear(Pub_Root_Tbl, 0, Pub_Root_Tbl.Length)
     Dim i As Integer
     Select Case ID
       Case 2

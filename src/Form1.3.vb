@@ -414,7 +414,7 @@ Err_out:
                 Case "None"
                     send_flag(i) = &H4E
                 Case "Odd"
-                    send_flag(i) = &H43
+                    send_flag(i) = &H4F
                 Case "Even"
                     send_flag(i) = &H45
             End Select

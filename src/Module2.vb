@@ -108,7 +108,7 @@ Module Module2
         Number_of_send = 5
         Comm_Send_Byte(1) = &H26
         Comm_Send_Byte(2) = &H4D
-        Comm_Send_Byte(3) = &H41
+        Comm_Send_Byte(3) = &H55
         Comm_Send_Byte(4) = &HD
         Comm_Send_Byte(5) = &HA
     End Sub
