@@ -30,6 +30,34 @@ Public Class ExitTests
 
     <Fact>
     Public Sub Closing_the_main_window_ends_the_program_and_frees_the_line()
+        Run_program_until(Sub(Window)
+                              ' With no window manager, the close a user asks for is the
+                              ' WM_DELETE_WINDOW message.
+                              Dim Display As IntPtr = XOpenDisplay(IntPtr.Zero)
+                              Dim Ev(23) As Long
+                              Ev(0) = 33
+                              Ev(4) = Window
+                              Ev(5) = XInternAtom(Display, "WM_PROTOCOLS", False).ToInt64()
+                              Ev(6) = 32
+                              Ev(7) = XInternAtom(Display, "WM_DELETE_WINDOW", False).ToInt64()
+                              XSendEvent(Display, New IntPtr(Window), False, IntPtr.Zero, Ev)
+                              XCloseDisplay(Display)
+                          End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Exit_button_ends_the_program()
+        ' The program's window lies over the one under test, at the same place.
+        Dim Spot As Drawing.Point
+        OnUi(Sub() Spot = Main_form.Button1.PointToScreen(New Drawing.Point(Main_form.Button1.Width \ 2, Main_form.Button1.Height \ 2)))
+        Run_program_until(Sub(Window) Process.Start("xdotool", "mousemove " & Spot.X & " " & Spot.Y & " click 1").WaitForExit())
+    End Sub
+
+    ''' <summary>
+    ''' Runs the program as a child process against the stand-in, waits for its main window, ends
+    ''' it with End_it, and checks that the process ends and the stand-in's line opens again.
+    ''' </summary>
+    Private Sub Run_program_until(ByVal End_it As Action(Of Long))
         Harness.Start()
         Dim Before As String() = Windows_named("Radio Modem SetUp Program Main")
         Dim Info As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """")
@@ -43,16 +71,9 @@ Public Class ExitTests
                 Window = Windows_named("Radio Modem SetUp Program Main").Except(Before).FirstOrDefault()
             Loop
             Assert.NotNull(Window)
-            ' Without a window manager, the close a user asks for is the WM_DELETE_WINDOW message.
-            Dim Display As IntPtr = XOpenDisplay(IntPtr.Zero)
-            Dim Ev(23) As Long
-            Ev(0) = 33
-            Ev(4) = CLng(Window)
-            Ev(5) = XInternAtom(Display, "WM_PROTOCOLS", False).ToInt64()
-            Ev(6) = 32
-            Ev(7) = XInternAtom(Display, "WM_DELETE_WINDOW", False).ToInt64()
-            XSendEvent(Display, New IntPtr(CLng(Window)), False, IntPtr.Zero, Ev)
-            XCloseDisplay(Display)
+            ' Let the port search finish before the program is ended.
+            Threading.Thread.Sleep(1000)
+            End_it(CLng(Window))
             Assert.True(Program.WaitForExit(15000), "the program did not end")
         Finally
             If Not Program.HasExited Then Program.Kill()
