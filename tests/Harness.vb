@@ -119,6 +119,24 @@ Public Module Harness
         Box.SelectedIndex = Box.Items.IndexOf(Item)
     End Sub
 
+    ''' <summary>
+    ''' With nothing chosen, the button of Pick passes over each of its Settings on the message board
+    ''' and sends the modem nothing.
+    ''' </summary>
+    Public Sub Assert_nothing_chosen_sends_nothing(ByVal Pick As Func(Of Form1, Button), ByVal Settings As Integer)
+        OnUi(Sub() Main_form.Dips_Clear())
+        Dim Frames As Integer = Frames_answered()
+        OnUi(Sub()
+                 Dim Lines As Integer = Main_form.Mess_bord.Items.Count
+                 Pick(Main_form).PerformClick()
+                 Dim Added As String() = Messages().Skip(Lines).ToArray()
+                 Assert.Equal(Settings, Added.Length)
+                 Assert.All(Added, Sub(m) Assert.EndsWith("パスしました。", m.Trim()))
+             End Sub)
+        Threading.Thread.Sleep(300)
+        Assert.Equal(Frames, Frames_answered())
+    End Sub
+
     Public Function Messages() As String()
         Return Main_form.Mess_bord.Items.Cast(Of String).ToArray()
     End Function

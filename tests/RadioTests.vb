@@ -48,17 +48,7 @@ Public Class RadioTests
 
     <Fact>
     Public Sub Write_with_nothing_chosen_sends_nothing()
-        OnUi(Sub() Main_form.Dips_Clear())
-        Dim Frames As Integer = Frames_answered()
-        OnUi(Sub()
-                 Dim Lines As Integer = Main_form.Mess_bord.Items.Count
-                 Main_form.B1.PerformClick()
-                 Dim Added As String() = Messages().Skip(Lines).ToArray()
-                 Assert.Equal(7, Added.Length)
-                 Assert.All(Added, Sub(m) Assert.EndsWith("パスしました。", m.Trim()))
-             End Sub)
-        Threading.Thread.Sleep(300)
-        Assert.Equal(Frames, Frames_answered())
+        Assert_nothing_chosen_sends_nothing(Function(f) f.B1, 7)
     End Sub
 
     <Fact>

@@ -42,17 +42,7 @@ Public Class UserSystemTests
 
     <Fact>
     Public Sub Set_with_nothing_chosen_sends_nothing()
-        OnUi(Sub() Main_form.Dips_Clear())
-        Dim Frames As Integer = Frames_answered()
-        OnUi(Sub()
-                 Dim Lines As Integer = Main_form.Mess_bord.Items.Count
-                 Main_form.Bu3.PerformClick()
-                 Dim Added As String() = Messages().Skip(Lines).ToArray()
-                 Assert.Equal(5, Added.Length)
-                 Assert.All(Added, Sub(m) Assert.EndsWith("パスしました。", m))
-             End Sub)
-        Threading.Thread.Sleep(300)
-        Assert.Equal(Frames, Frames_answered())
+        Assert_nothing_chosen_sends_nothing(Function(f) f.Bu3, 5)
     End Sub
 
     <Fact>
