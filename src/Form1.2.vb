@@ -124,7 +124,8 @@ Partial Public Class Form1
         Comm_Close1() 'シリアルポートをクローズ
       End If
       ' The state is read back after the open or close call instead of assumed, so a failed open
-      ' still shows the off caption and the gray image.
+      ' still shows the off caption and the gray image. The image it replaces is disposed after.
+      Dim Old_image As Image = PBox1.Image
       If S_Port1.IsOpen = False Then
         Port_on_off.Text = "通信ﾎﾟｰﾄon"
         PBox1.Image = System.Drawing.Bitmap.FromFile(Main_Path & "C_Gray.bmp")
@@ -132,6 +133,7 @@ Partial Public Class Form1
         Port_on_off.Text = "通信ﾎﾟｰﾄoff"
         PBox1.Image = System.Drawing.Bitmap.FromFile(Main_Path & "C_Green.bmp")
       End If
+      If Old_image IsNot Nothing Then Old_image.Dispose()
     End If
   End Sub
   Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

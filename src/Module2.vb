@@ -1065,7 +1065,7 @@ Asc_Check_end:
         jj = 5
         For ii = 1 To root_lim
             jj = jj + 1
-            Comm_Send_Byte(jj) = Asc(Mid(Trim(Datatxt), ii, 1))
+            Comm_Send_Byte(jj) = Asc(Mid(Datatxt, ii, 1))
         Next
 
         Comm_Send_Byte(5 + root_lim + 1) = &HD
@@ -1137,7 +1137,7 @@ Asc_Check_end:
         jj = 5
         For ii = 1 To len_Txt
             jj = jj + 1
-            Comm_Send_Byte(jj) = Asc(Mid(Trim(Datatxt), ii, 1))
+            Comm_Send_Byte(jj) = Asc(Mid(Datatxt, ii, 1))
         Next
 
         Select Case Comm

@@ -114,6 +114,16 @@ Public Class RadioTests
     End Sub
 
     <Fact>
+    Public Sub Data_frames_send_the_payload_with_its_spaces()
+        Assert.Equal("OK", Com_DT_Set("1F", "AB "))
+        Assert.Equal("@DT1FAB " & vbCrLf, Sent())
+        OnUi(Sub()
+                 Assert.Equal("OK", Com_DTR_Set("CP", "", "1F", " AB"))
+                 Assert.Equal("@CP1F AB" & vbCrLf, Sent())
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Route_table_puts_the_destination_after_the_last_relay()
         OnUi(Sub()
                  With Main_form()
