@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "HANDLES"
-    Private Sub Button1P_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Set_butt_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
 
         Dim flag As Boolean
@@ -259,7 +259,7 @@ Err_out:
         Mess_bord.SelectedIndex = Mess_bord.Items.Count - 1
         Masking(True)
     End Sub
-    Private Sub Button2P_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Set_butt2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If Open_port_Check() = False Then Exit Sub
         Dim i As Integer
@@ -316,7 +316,7 @@ Err_out:
 
     End Sub
 
-    Private Sub ComboBox3P_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Commbo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 
@@ -493,7 +493,7 @@ Err_out:
             confirm(i).Text = String.Empty
         Next
         For i = 1 To 11
-            ' Route boxes go back to index 0, not -1, because Button1P_1 treats index 0 as "no
+            ' Route boxes go back to index 0, not -1, because Set_butt_Click treats index 0 as "no
             ' route".
             Commbo2(i).SelectedIndex = 0
             Lb_TBL2(i).Text = String.Empty

@@ -30,7 +30,7 @@ Partial Public Class Form1
     End If
 
     ' All eleven entries must be assigned before the next loop, because setting SelectedIndex
-    ' there can raise ComboBox, which reads every Commbo2 entry.
+    ' there can raise Commbo2_SelectedIndexChanged, which reads every Commbo2 entry.
     Commbo2(1) = ComboBox1
     Commbo2(2) = ComboBox2
     Commbo2(3) = ComboBox3
@@ -44,7 +44,7 @@ Partial Public Class Form1
     Commbo2(11) = ComboBox11
 
     For ListIndex = 1 To 11
-      AddHandler Commbo2(ListIndex).SelectedIndexChanged, AddressOf ComboBox
+      AddHandler Commbo2(ListIndex).SelectedIndexChanged, AddressOf Commbo2_SelectedIndexChanged
       Commbo2(ListIndex).SelectedIndex = 0
     Next ListIndex
 
@@ -61,13 +61,13 @@ Partial Public Class Form1
     Lb_TBL2(11) = Label30
 
     For ListIndex = 1 To 11
-      AddHandler Lb_TBL2(ListIndex).Click, AddressOf Label
+      AddHandler Lb_TBL2(ListIndex).Click, AddressOf Label_Click
     Next ListIndex
 
     Set_butt(1) = B1
     Set_butt(7) = B7
-    AddHandler Set_butt(1).Click, AddressOf Button1P_1
-    AddHandler Set_butt(7).Click, AddressOf Button1P_1
+    AddHandler Set_butt(1).Click, AddressOf Set_butt_Click
+    AddHandler Set_butt(7).Click, AddressOf Set_butt_Click
 
     confirm(1) = L1
     confirm(2) = L2
@@ -77,15 +77,15 @@ Partial Public Class Form1
     confirm(6) = L6
 
     For ListIndex = 1 To 6
-      AddHandler confirm(ListIndex).Click, AddressOf Label
+      AddHandler confirm(ListIndex).Click, AddressOf Label_Click
     Next ListIndex
 
     Set_butt2(3) = Bu3
     Set_butt2(4) = Bu4
     Set_butt2(6) = Bu6
-    AddHandler Set_butt2(3).Click, AddressOf Button2P_1
-    AddHandler Set_butt2(4).Click, AddressOf Button2P_1
-    AddHandler Set_butt2(6).Click, AddressOf Button2P_1
+    AddHandler Set_butt2(3).Click, AddressOf Set_butt2_Click
+    AddHandler Set_butt2(4).Click, AddressOf Set_butt2_Click
+    AddHandler Set_butt2(6).Click, AddressOf Set_butt2_Click
 
     confirm2(1) = La1
     confirm2(2) = La2
@@ -95,7 +95,7 @@ Partial Public Class Form1
     confirm2(6) = La6
 
     For ListIndex = 1 To 6
-      AddHandler confirm2(ListIndex).Click, AddressOf Label
+      AddHandler confirm2(ListIndex).Click, AddressOf Label_Click
     Next ListIndex
 
     Commbo1(1) = ComboBox16
@@ -105,7 +105,7 @@ Partial Public Class Form1
     Commbo1(5) = ComboBox20
 
     For ListIndex = 1 To 5
-      AddHandler Commbo1(ListIndex).Click, AddressOf ComboBox3P_1
+      AddHandler Commbo1(ListIndex).Click, AddressOf Commbo1_Click
     Next ListIndex
 
     ' C_Gray.bmp and C_Green.bmp must sit next to the executable, since FromFile throws when the
@@ -192,7 +192,7 @@ Partial Public Class Form1
     End Select
   End Sub
 
-  Private Sub ComboBox(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Commbo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     Dim Start_no As Integer
     Dim i As Integer
     ' "NA" as the destination resets and disables every relay box.
@@ -224,7 +224,7 @@ Partial Public Class Form1
     End If
   End Sub
 
-  Private Sub Label(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
   End Sub
 
   ''' <summary>
