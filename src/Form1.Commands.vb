@@ -8,7 +8,7 @@ Partial Public Class Form1
         Dim flag As Boolean
         Dim str_buff As String
         Dim wk_str As String
-        Dim ABC(12) As String
+        Dim route_ids(12) As String
         Dim err_mess As String = "通信ｴﾗｰです。"
         If Open_port_Check() = False Then Exit Sub
         Dim send_flag As String
@@ -158,28 +158,28 @@ Next_sec:
                         ' index 0, so boxes after a gap are never sent.
                         For i = 1 To 11
                             If Commbo2(i).SelectedIndex <> 0 Then
-                                ABC(i) = Commbo2(i).Text
+                                route_ids(i) = Commbo2(i).Text
                                 k = k + 1
                             Else
                                 Exit For
                             End If
                         Next
                         ' After the loop, i is the first slot not filled. If all 11 are set, the
-                        ' loop leaves i at 12, which is why ABC is sized to index 12. The value
-                        ' read from confirm(2) becomes the last entry, so k counts the route
+                        ' loop leaves i at 12, which is why route_ids is sized to index 12. The
+                        ' value read from confirm(2) becomes the last entry, so k counts the route
                         ' stations plus one. For example, with Commbo2(1) and (2) chosen and (3)
-                        ' at index 0, ABC(3) = ref_val and k = 3.
-                        ABC(i) = ref_val
+                        ' at index 0, route_ids(3) = ref_val and k = 3.
+                        route_ids(i) = ref_val
                         k = k + 1
 
-                        ' Every pair in ABC(1..k) is compared, and empty later entries are
+                        ' Every pair in route_ids(1..k) is compared, and empty later entries are
                         ' skipped. Each duplicate pair raises its own prompt, and Cancel on any
                         ' one of them abandons the whole write.
                         For tmp = 1 To k
                             For tmp2 = tmp + 1 To k
-                                If ABC(tmp2) <> String.Empty Then
+                                If route_ids(tmp2) <> String.Empty Then
 
-                                    If ABC(tmp) = ABC(tmp2) Then
+                                    If route_ids(tmp) = route_ids(tmp2) Then
                                         If MsgBox("中継ルートに重複データが存在します。設定を実行しますか？", MsgBoxStyle.OkCancel) = MsgBoxResult.Cancel Then
                                             Mess_bord.Items.Add(vbCrLf)
                                             Mess_bord.Items.Add("******  設定をキャセルしました。  ******")

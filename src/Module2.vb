@@ -524,21 +524,21 @@ Com_RI_err:
 Com_RM_err:
         Return "V1"
     End Function
-    Public Function Com_CH_Set(ByVal ID_No As String, ByVal write_read_flag As String) 'CHフレームセット
+    Public Function Com_CH_Set(ByVal CH_No As String, ByVal write_read_flag As String) 'CHフレームセット
         Com_CH_Set = "OK"
 
         Select Case write_read_flag
             Case "W"
                 ' The limits are compared with the text parsed as hex, so 7 and 46 admit "07" to
                 ' "2E". "10" (16) passes and "2F" (47) fails.
-                Com_CH_Set = Value1_Check(2, 7, 46, ID_No)
+                Com_CH_Set = Value1_Check(2, 7, 46, CH_No)
                 If Com_CH_Set <> "OK" Then
                     GoTo Com_CH_end
                 End If
                 Number_of_send = 7
                 ReDim Comm_Send_Byte(Number_of_send)
-                Comm_Send_Byte(4) = Asc(Mid(Trim(ID_No), 1, 1))
-                Comm_Send_Byte(5) = Asc(Mid(Trim(ID_No), 2, 1))
+                Comm_Send_Byte(4) = Asc(Mid(Trim(CH_No), 1, 1))
+                Comm_Send_Byte(5) = Asc(Mid(Trim(CH_No), 2, 1))
                 Comm_Send_Byte(6) = &HD
                 Comm_Send_Byte(7) = &HA
             Case "R"
@@ -775,7 +775,7 @@ Com_DT05CHC_end:
     End Function
 
 
-    Public Function Com_DT07CHWC_Set(ByVal omm_flag As String, ByVal Datatxt As String) 'WCコマンドフレームセット
+    Public Function Com_DT07CHWC_Set(ByVal Option_flag As String, ByVal Datatxt As String) 'WCコマンドフレームセット
         Dim ii As Integer
         Dim step_lim As Integer
         Com_DT07CHWC_Set = "OK"
@@ -817,7 +817,7 @@ Com_DT05CHC_end:
         Comm_Send_Byte(11) = &H2F
         Comm_Send_Byte(12) = &H57
         Comm_Send_Byte(13) = &H2F
-        Select Case omm_flag
+        Select Case Option_flag
             Case "C"
                 Comm_Send_Byte(14) = &H43
             Case "F"
@@ -832,7 +832,7 @@ Com_DT05CHC_end:
 
 Com_DT07CHWC_end:
     End Function
-    Public Function Com_DT03SRC_Set(ByVal Comm_flag As String) 'SRコマンドフレームセット
+    Public Function Com_DT03SRC_Set(ByVal Option_flag As String) 'SRコマンドフレームセット
         Dim ii As Integer
         Dim step_lim As Integer
         Com_DT03SRC_Set = "OK"
@@ -867,7 +867,7 @@ Com_DT07CHWC_end:
         Comm_Send_Byte(8) = &H52
         Comm_Send_Byte(9) = &H2F
 
-        Select Case Comm_flag
+        Select Case Option_flag
             Case "C"
                 Comm_Send_Byte(10) = &H43
             Case "F"
@@ -1000,11 +1000,11 @@ Byte_Check_end:
         Asc_Check = "OK"
         Dim Len_data As Integer
         Dim jj As Integer
-        Dim ID_No As Byte
+        Dim ch_code As Byte
         Len_data = Len(Target_Data)
         For jj = 1 To Len_data
-            ID_No = Asc(Mid(Target_Data, jj, 1))
-            If Low_limit > ID_No Or Hi_Limit < ID_No Then
+            ch_code = Asc(Mid(Target_Data, jj, 1))
+            If Low_limit > ch_code Or Hi_Limit < ch_code Then
                 Asc_Check = "D1"
                 GoTo Asc_Check_end
             End If
@@ -1032,7 +1032,7 @@ Asc_Check_end:
     Public Function Com_DT_Set(ByVal get_Value As String, ByVal Datatxt As String)    'DTフレームセット
         Dim ii As Integer
         Dim jj As Integer
-        Dim root_lim As Integer
+        Dim len_Txt As Integer
         Com_DT_Set = "OK"
 
 
@@ -1049,11 +1049,11 @@ Asc_Check_end:
             Exit Function
         End If
 
-        root_lim = Len(Datatxt)
+        len_Txt = Len(Datatxt)
 
         ' Example: destination "1F" and payload "AB" give 5 + 2 + 2 = 9 bytes, with the payload in
         ' 6 and 7, CR at 8 and LF at 9.
-        Number_of_send = 5 + root_lim + 2
+        Number_of_send = 5 + len_Txt + 2
         ReDim Comm_Send_Byte(Number_of_send)
         Comm_Send_Byte(1) = &H40
         Comm_Send_Byte(2) = &H44
@@ -1063,13 +1063,13 @@ Asc_Check_end:
         Comm_Send_Byte(5) = Asc(Mid(Trim(get_Value), 2, 1))
 
         jj = 5
-        For ii = 1 To root_lim
+        For ii = 1 To len_Txt
             jj = jj + 1
             Comm_Send_Byte(jj) = Asc(Mid(Datatxt, ii, 1))
         Next
 
-        Comm_Send_Byte(5 + root_lim + 1) = &HD
-        Comm_Send_Byte(5 + root_lim + 2) = &HA
+        Comm_Send_Byte(5 + len_Txt + 1) = &HD
+        Comm_Send_Byte(5 + len_Txt + 2) = &HA
 
     End Function
 
