@@ -6,18 +6,15 @@ Partial Public Class Form1
 
 
         Dim flag As Boolean
-        Dim str_buff As String
         Dim wk_str As String
         Dim route_ids(12) As String
         Dim err_mess As String = "通信ｴﾗｰです。"
         If Open_port_Check() = False Then Exit Sub
-        Dim send_flag As String
         Dim i As Integer
         Dim ref_val As String
         Dim tmp As Integer
         Dim k As Integer
         Dim tmp2 As Integer
-        str_buff = String.Empty
         ' Every path after this point must reach Err_out so that Masking(True) enables the form
         ' again.
         Masking(False)
@@ -51,7 +48,7 @@ Partial Public Class Form1
                         MsgBox("機器ID設定に誤りがあります。")
                         GoTo Err_out
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
                         flag = True
                     End If
                 Else
@@ -75,7 +72,7 @@ Partial Public Class Form1
                         MsgBox("使用ﾁｬﾝﾈﾙ設定に誤りがあります。")
                         GoTo Err_out
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
                     End If
                 Else
                     Mess_bord.Items.Add("使用ﾁｬﾝﾈﾙの設定をパスしました。 ")
@@ -95,7 +92,7 @@ Next_sec:
                         MsgBox("空中線電力低下装置設定に誤りがあります。")
                         GoTo Err_out
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
                     End If
 
                 Else
@@ -115,7 +112,7 @@ Next_sec:
                         MsgBox("RSSI情報付加ﾓｰﾄﾞ設定に誤りがあります。")
                         GoTo Err_out
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
                     End If
                 Else
                     Mess_bord.Items.Add("RSSI情報付加ﾓｰﾄﾞの設定をパスしました。 ")
@@ -133,7 +130,7 @@ Next_sec:
                         MsgBox("ｴﾗｰ訂正ﾌﾟﾛﾄｺﾙ設定に誤りがあります。")
                         GoTo Err_out
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
 
                     End If
                 Else
@@ -147,7 +144,7 @@ Next_sec:
                     If Com_EI_Set(Combo_kiki1.Text, "R") <> "OK" Then
                         MsgBox(err_mess)
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
                         ref_val = confirm(2).Text
                         ' flag is True only when a device ID write was sent earlier in this same
                         ' run. Otherwise the value read back is cleared from confirm(2) after
@@ -195,12 +192,12 @@ Next_sec:
                         If Com_RT_Set(2, "W") <> "OK" Then
                             MsgBox("中継ﾙｰﾄ設定に誤りがあります。")
                         Else
-                            send_flag = send_Receive()
+                            send_Receive()
                             ' The destination is written only after the route write succeeds, and
                             ' never when the first box reads "NA".
                             If Commbo2(1).Text <> "NA" Then
                                 Com_DI_Set(Commbo2(1).Text, "W")
-                                send_flag = send_Receive()
+                                send_Receive()
                             End If
                         End If
                     End If
@@ -221,31 +218,31 @@ Next_sec:
                     If Com_EI_Set(Combo_kiki1.Text, "R") <> "OK" Then
                         MsgBox(err_mess)
                     Else
-                        send_flag = send_Receive()
+                        send_Receive()
                         If Com_CH_Set(Combo_Auto_CH.Text, "R") <> "OK" Then
                             MsgBox(err_mess)
                         Else
-                            send_flag = send_Receive()
+                            send_Receive()
                             If Com_PW_Set(PW_flag.Text, "R") <> "OK" Then
                                 MsgBox(err_mess)
                             Else
-                                send_flag = send_Receive()
+                                send_Receive()
                                 If Com_SI_Set(SI_flag.Text, "R") <> "OK" Then
                                     MsgBox(err_mess)
                                 Else
-                                    send_flag = send_Receive()
+                                    send_Receive()
                                     If Com_EC_Set(EC_flag.Text, False, "R") <> "OK" Then
                                         MsgBox(err_mess)
                                     Else
 
-                                        send_flag = send_Receive()
+                                        send_Receive()
                                         For i = 1 To 11
                                             Lb_TBL2(i).Text = String.Empty
                                         Next
                                         If Com_RT_Set(2, "R") <> "OK" Then
                                             MsgBox(err_mess)
                                         Else
-                                            send_flag = send_Receive()
+                                            send_Receive()
                                         End If
                                     End If
                                 End If
@@ -264,8 +261,6 @@ Err_out:
         If Open_port_Check() = False Then Exit Sub
         Dim i As Integer
         Dim ans As DialogResult
-        Dim str_buff As String
-        str_buff = String.Empty
         Masking(False)
 
         Mode_flag = "RM2"
@@ -306,7 +301,7 @@ Err_out:
                 End If
                 Mode_flag = "RM2"
                 Make_IZ()
-                str_buff = send_Receive()
+                send_Receive()
                 ' The form is cleared even when an initialize step failed.
                 Dips_Clear()
         End Select
@@ -461,8 +456,6 @@ Err_out:
     End Function
 
     Public Sub Communication_Res()
-        Dim tmp As String
-        tmp = String.Empty
         ' Only a timeout on the mode read stops the sequence. Replies to the later reads are not
         ' checked.
         Res_MO()
@@ -470,15 +463,15 @@ Err_out:
             Exit Sub
         End If
         Res_BR()
-        tmp = send_Receive()
+        send_Receive()
         Res_DA()
-        tmp = send_Receive()
+        send_Receive()
         Res_PB()
-        tmp = send_Receive()
+        send_Receive()
         Res_SB()
-        tmp = send_Receive()
+        send_Receive()
         Make_VR()
-        tmp = send_Receive()
+        send_Receive()
     End Sub
 
     Public Sub Dips_Clear()
