@@ -359,17 +359,17 @@ Err_out:
             ' still sent.
             Select Case wk_str
                 Case "1200"
-                    send_flag(i) = &H12S
+                    send_flag(i) = &H12
                 Case "2400"
-                    send_flag(i) = &H24S
+                    send_flag(i) = &H24
                 Case "4800"
-                    send_flag(i) = &H48S
+                    send_flag(i) = &H48
                 Case "9600"
-                    send_flag(i) = &H96S
+                    send_flag(i) = &H96
                 Case "19200"
-                    send_flag(i) = &H19S
+                    send_flag(i) = &H19
                 Case "38400"
-                    send_flag(i) = &H38S
+                    send_flag(i) = &H38
             End Select
             Make_RM2_BR(send_flag(i))
             If send_Receive() = "OK" Then
@@ -387,9 +387,9 @@ Err_out:
             Select Case wk_str
                 ' &H37 and &H38 are the ASCII characters "7" and "8".
                 Case 7
-                    send_flag(i) = &H37S
+                    send_flag(i) = &H37
                 Case 8
-                    send_flag(i) = &H38S
+                    send_flag(i) = &H38
             End Select
             Make_RM2_DA(send_flag(i))
             If send_Receive() = "OK" Then

@@ -160,7 +160,7 @@ Partial Public Class Form1
     Form2.Show()
   End Sub
 
-  Public Function send_Receive() As Object
+  Public Function send_Receive() As String
     Dim Receive_data As String = Data_Receive()
     ' This keeps the newest message selected. On an empty list it sets -1, which clears the
     ' selection.
@@ -234,11 +234,11 @@ Partial Public Class Form1
   Private Function Set_Check_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) As Object
     Mode_flag = "MU2"
     Dim Receive_data As String = String.Empty
-    If Com_GI_Set(String.Empty, "R") = "OK" Then Receive_data = CStr(send_Receive())
-    If Com_EI_Set(String.Empty, "R") = "OK" Then Receive_data = CStr(send_Receive())
-    If Com_DI_Set(String.Empty, "R") = "OK" Then Receive_data = CStr(send_Receive())
-    If Com_CH_Set(String.Empty, "R") = "OK" Then Receive_data = CStr(send_Receive())
-    If Com_RT_Set(2, "R") = "OK" Then Receive_data = CStr(send_Receive())
+    If Com_GI_Set(String.Empty, "R") = "OK" Then Receive_data = send_Receive()
+    If Com_EI_Set(String.Empty, "R") = "OK" Then Receive_data = send_Receive()
+    If Com_DI_Set(String.Empty, "R") = "OK" Then Receive_data = send_Receive()
+    If Com_CH_Set(String.Empty, "R") = "OK" Then Receive_data = send_Receive()
+    If Com_RT_Set(2, "R") = "OK" Then Receive_data = send_Receive()
     Return Receive_data
   End Function
 End Class
