@@ -1115,11 +1115,10 @@ Asc_Check_end:
         ' For DT, Option_Com must be exactly two characters, since two are copied. For CP,
         ' Len(Option_Com) stands in for the separator byte, so it must be one character when
         ' routes follow and empty when none. Otherwise the length will not match the bytes
-        ' written. Hops are counted with a literal 2 here, which must agree with Step_C. Example
-        ' for DT with a five-character payload, a two-character option and one hop: 5 + 5 + 2 + 2
-        ' + 2 = 16. That gives header 1-3, destination 4-5, payload 6-10, option 11-12, hop 13-14,
-        ' CR 15 and LF 16.
-        Number_of_send = 5 + len_Txt + Len(Option_Com) + root_count * 2 + 2
+        ' written. Example for DT with a five-character payload, a two-character option and one
+        ' hop: 5 + 5 + 2 + 2 + 2 = 16. That gives header 1-3, destination 4-5, payload 6-10,
+        ' option 11-12, hop 13-14, CR 15 and LF 16.
+        Number_of_send = 5 + len_Txt + Len(Option_Com) + root_count * Step_C + 2
         ReDim Comm_Send_Byte(Number_of_send)
         Comm_Send_Byte(1) = &H40
         Select Case Comm
